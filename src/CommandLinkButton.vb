@@ -56,8 +56,7 @@ Public Class CommandLinkButton
 #If VISTAMANIFEST Then
         ' Reading Handle creates the native window if it does not exist yet, so the note reaches
         ' the control at once.
-        Dim handleRef As New HandleRef(Me, Me.Handle)
-        SendMessage(handleRef, BCM_SETNOTE, IntPtr.Zero, NoteText)
+        SendMessage(New HandleRef(Me, Me.Handle), BCM_SETNOTE, IntPtr.Zero, NoteText)
 #End If
     End Sub
 
